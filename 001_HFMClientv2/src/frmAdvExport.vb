@@ -15,8 +15,77 @@ Friend Class frmAdvExport
 
     Private Sub cmdGo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdGo.Click
 
+        ' The data extract takes one scenario and one year, so one file is written for each checked
+        ' Scenario x Year pair, named by the template; the checked periods, entities and accounts
+        ' go into every file.
+        Dim vMembers(6) As Object
+        Dim vParents(6) As Object
+        Dim lDim As Integer
+        Dim oDataLoad As HSVCDATALOADLib.HsvcDataLoad
+        Dim sScenario As String = vbNullString
+        Dim sYear As String = vbNullString
+        Dim sFileName As String
+        Dim iFileCount As Integer = 0
+        Dim sDateTime As String = Format(Now, "yyyyMMdd_HHmmss")
 
+        If Trim(txtFileFolder.Text) = "" OrElse Not System.IO.Directory.Exists(txtFileFolder.Text) Then
+            MsgBox("The specified folder does not exist!", MsgBoxStyle.Critical, "File Folder Location Error")
+            Exit Sub
+        End If
 
+        For Each lDim In New Integer() {0, 1, 2, 4, 6}
+            oFormPOV.GetCheckedItems(lDim, vMembers(lDim), vParents(lDim))
+            If IsNothing(vMembers(lDim)) Then
+                MsgBox("You must select at least one member from each dimension!", MsgBoxStyle.Exclamation, "Data Export")
+                Exit Sub
+            End If
+        Next
+
+        Cursor.Current = Cursors.WaitCursor
+
+        Try
+            oDataLoad = New HSVCDATALOADLib.HsvcDataLoad
+            oDataLoad.SetSession(Core.oSession)
+            oDataLoad.ExtractOptions(HSVCDATALOADLib.HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_PERIOD_SUBSET).CurrentValue = vMembers(2)
+            oDataLoad.ExtractOptions(HSVCDATALOADLib.HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_ENTITY_SUBSET).CurrentValue = vMembers(4)
+            oDataLoad.ExtractOptions(HSVCDATALOADLib.HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_PARENT_SUBSET).CurrentValue = vParents(4)
+            oDataLoad.ExtractOptions(HSVCDATALOADLib.HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_ACCOUNT_SUBSET).CurrentValue = vMembers(6)
+            If RadioButton1.Checked Then
+                oDataLoad.ExtractOptions(HSVCDATALOADLib.HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_VIEW).CurrentValue = HSVCDATALOADLib.HSV_DATA_VIEW.HSV_DATA_VIEW_YTD
+            ElseIf RadioButton2.Checked Then
+                oDataLoad.ExtractOptions(HSVCDATALOADLib.HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_VIEW).CurrentValue = HSVCDATALOADLib.HSV_DATA_VIEW.HSV_DATA_VIEW_PERIODIC
+            Else
+                oDataLoad.ExtractOptions(HSVCDATALOADLib.HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_VIEW).CurrentValue = HSVCDATALOADLib.HSV_DATA_VIEW.HSV_DATA_VIEW_SCENARIO
+            End If
+            oDataLoad.ExtractOptions(HSVCDATALOADLib.HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_DELIMITER_CHAR).CurrentValue = TextBox3.Text
+            oDataLoad.ExtractOptions(HSVCDATALOADLib.HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_EXTRACT_CALC).CurrentValue = CheckBox2.Checked
+
+            For Each lScenario As Integer In vMembers(0)
+                Core.oSession.Metadata.Scenarios.GetLabel(lScenario, sScenario)
+                oDataLoad.ExtractOptions(HSVCDATALOADLib.HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_SCENARIO_SUBSET).CurrentValue = lScenario
+                For Each lYear As Integer In vMembers(1)
+                    Core.oSession.Metadata.Years.GetLabel(lYear, sYear)
+                    oDataLoad.ExtractOptions(HSVCDATALOADLib.HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_YEAR_SUBSET).CurrentValue = lYear
+
+                    sFileName = txtFileNameTemplate.Text.Replace("#App#", Core.sApplication).Replace("#Scenario#", sScenario).Replace("#Year#", sYear).Replace("#DateTime#", sDateTime)
+                    lblStatus.Text = "Exporting " & sScenario & " " & sYear & " to " & sFileName & "..."
+                    lblStatus.Refresh()
+
+                    ' The log sits beside the data file, under the same name ending in .log.
+                    oDataLoad.Extract(System.IO.Path.Combine(txtFileFolder.Text, sFileName), System.IO.Path.Combine(txtFileFolder.Text, System.IO.Path.ChangeExtension(sFileName, ".log")))
+                    iFileCount = iFileCount + 1
+                Next
+            Next
+
+            lblStatus.Text = "Ready"
+            Cursor.Current = Cursors.Default
+            MsgBox(CStr(iFileCount) & " data file(s) written to " & txtFileFolder.Text, MsgBoxStyle.Information, "Data Export")
+
+        Catch ex As Exception
+            lblStatus.Text = "Export failed"
+            Cursor.Current = Cursors.Default
+            MsgBox("Error occured during the data export : " & ex.Message, MsgBoxStyle.Critical, "Data Export")
+        End Try
 
     End Sub
 

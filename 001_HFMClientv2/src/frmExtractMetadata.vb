@@ -100,6 +100,7 @@ Public Class frmExtractMetadata
             oMetadataLoadACV.ExtractOptions(HSVMETADATALOADACVLib.HSV_METADATAEXTRACT_OPTION.HSV_MDEXTRACT_OPT_SYSTEMACCOUNTS).CurrentValue = CheckBox11.Checked
             oMetadataLoadACV.ExtractOptions(HSVMETADATALOADACVLib.HSV_METADATAEXTRACT_OPTION.HSV_MDEXTRACT_OPT_ICPS).CurrentValue = CheckBox12.Checked
             oMetadataLoadACV.ExtractOptions(HSVMETADATALOADACVLib.HSV_METADATAEXTRACT_OPTION.HSV_MDEXTRACT_OPT_VALUES).CurrentValue = CheckBox13.Checked
+            oMetadataLoadACV.ExtractOptions(HSVMETADATALOADACVLib.HSV_METADATAEXTRACT_OPTION.HSV_MDEXTRACT_OPT_DELIMITER_CHAR).CurrentValue = txtDelimiterCharacter.Text
 
             ' The format depends only on the last three characters, ignoring case. "out.xml" gives
             ' XML. "out.app", "out.txt" and "out.XmL2" give delimited text.

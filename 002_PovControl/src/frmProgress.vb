@@ -14,6 +14,7 @@ Friend Class frmProgress
 				System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 				' Stopped before hiding so no further ticks update the hidden window.
 				Timer1.Enabled = False
+				frmMain.oStarSchema.QuitAsynchronousTask()
 				' Hide keeps the form instance rather than disposing it.
 				Me.Hide()
 			End If
@@ -58,8 +59,11 @@ ErrorHandler:
 		Dim lCurRecProcessed As Double
 		Dim lErrorCode As Integer
 		Dim lCurrentState As Integer
+		Dim bIsRunning As Boolean
 		
 		On Error GoTo ErrorHandler
+		
+		frmMain.oStarSchema.GetAsynchronousTaskStatus(lCurrentState, lRecCount, lCurRecProcessed, bIsRunning, lErrorCode)
 		
 		' reset the progress bar
 		wndProgress.Min = 0

@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
 
-' Stand-in for the HFM server that the client libraries reach: it is the data file server.xml
-' beside this assembly (users, registered DSNs, applications with their 12 dimensions, metadata
+' Stand-in for the HFM server that the client libraries reach: it is the data file server.xml in
+' the program's folder (users, registered DSNs, applications with their 12 dimensions, metadata
 ' lists and stored data cells), read once per process, and the sessions opened on it.
 
 Friend Class ServerUser
@@ -52,7 +52,7 @@ Friend Class ServerApp
 End Class
 
 Friend Module Server
-    Public ReadOnly Folder As String = IO.Path.GetDirectoryName(GetType(Server).Assembly.Location)
+    Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
     Public Name As String
     Public Product As String
     Public TaskStepMs As Integer
