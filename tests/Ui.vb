@@ -43,6 +43,16 @@ Friend Module Ui
         Run(Sub() form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty}), replies)
     End Sub
 
+    ''' <summary>Lets the windows run until the condition holds, ten seconds at most.</summary>
+    Public Sub WaitFor(condition As Func(Of Boolean))
+        Dim deadline = Now.AddSeconds(10)
+        Do Until condition() OrElse Now > deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Assert.True(condition())
+    End Sub
+
     Public Function Find(Of T As Control)(window As Control, name As String) As T
         Return window.Controls.Find(name, True).OfType(Of T)().First()
     End Function
