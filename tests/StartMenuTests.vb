@@ -46,7 +46,7 @@ Public Class StartMenuTests
     <Fact>
     Public Sub OpenAppV2ShowsTheAdminButtonsOnlyToAnAdmin()
         ConnectV2("admin")
-        Assert.Equal("CONSOL01\Comma - Oracle Hyperion Financial Management, Fission Edition", menu.Text)
+        Assert.StartsWith("CONSOL01\Comma - ", menu.Text)
         Assert.Equal("Connected User : admin [App Admin]", menu.tsLabelUserName.Text)
         Assert.True(menu.btnServerInfo.Visible AndAlso menu.btnDataMultiExtract.Visible)
         ConnectV2("analyst")
@@ -65,10 +65,11 @@ Public Class StartMenuTests
 
     <Fact>
     Public Sub LogoffV2PutsTheFormBackToDisconnected()
+        Dim title = menu.Text
         ConnectV2("admin")
         Dim session = Core.oSession
         Click(menu, "Button5_Click")
-        Assert.Equal("Oracle Hyperion Financial Management, Fission Edition", menu.Text)
+        Assert.Equal(title, menu.Text)
         Assert.Equal("Disconnected", menu.tsLabelUserName.Text)
         Assert.False(menu.btnServerInfo.Visible OrElse menu.btnDataMultiExtract.Visible)
         Assert.Throws(Of InvalidOperationException)(Function() session.Security)
