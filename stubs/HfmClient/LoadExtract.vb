@@ -154,7 +154,7 @@ Namespace HSVCDATALOADLib
             Dim value = Function(o As HSV_DATAEXTRACT_OPTION) options(o).CurrentValue
             Dim subset = Function(o As HSV_DATAEXTRACT_OPTION) CType(value(o), IEnumerable).Cast(Of Object)().Select(Function(x) CInt(x)).ToList()
             Dim view = {"", "YTD", "Periodic"}(CInt(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_VIEW)))
-            Dim lines = From c In app.Cells
+            Dim lines = (From c In app.Cells
                         Where c.Ids(0) = CInt(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_SCENARIO_SUBSET)) AndAlso
                               c.Ids(1) = CInt(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_YEAR_SUBSET)) AndAlso
                               subset(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_PERIOD_SUBSET).Contains(c.Ids(2)) AndAlso
@@ -164,8 +164,7 @@ Namespace HSVCDATALOADLib
                         Let cellView = If(view = "", app.Dimensions(0).Members(c.Ids(0)).DefaultView, view)
                         Select String.Join(CStr(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_DELIMITER_CHAR)),
                             Enumerable.Range(0, 12).Select(Function(d) If(d = 3, cellView, app.Label(d, c.Ids(d)))).Concat(
-                                {app.ViewAmount(c, cellView).ToString(CultureInfo.InvariantCulture)}))
-            lines = lines.ToList()
+                                {app.ViewAmount(c, cellView).ToString(CultureInfo.InvariantCulture)}))).ToList()
             IO.File.WriteAllLines(dataFile, lines)
             IO.File.WriteAllLines(logFile, {"Data extract of application " & app.Name & " " & Now.ToString("s"),
                                             "Data extract completed: " & lines.Count() & " lines written to " & dataFile})
