@@ -35,10 +35,6 @@ Friend Module Ui
     End Sub
 
     ''' <summary>Calls a form's own event handler, as the control it handles would.</summary>
-    Public Sub Click(form As Form, handler As String)
-        Run(Sub() form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty}))
-    End Sub
-
     Public Sub Click(form As Form, handler As String, ParamArray replies() As Action(Of Form))
         Run(Sub() form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty}), replies)
     End Sub
