@@ -152,7 +152,7 @@ Namespace HSVCDATALOADLib
             session.EnsureOpen()
             Dim app = session.App
             Dim value = Function(o As HSV_DATAEXTRACT_OPTION) options(o).CurrentValue
-            Dim subset = Function(o As HSV_DATAEXTRACT_OPTION) CType(value(o), IEnumerable).Cast(Of Object)().Select(Function(x) CInt(x)).ToList()
+            Dim subset = Function(o As HSV_DATAEXTRACT_OPTION) Server.IdList(value(o))
             Dim view = {"", "YTD", "Periodic"}(CInt(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_VIEW)))
             Dim lines = (From c In app.Cells
                         Where c.Ids(0) = CInt(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_SCENARIO_SUBSET)) AndAlso

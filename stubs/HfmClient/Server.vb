@@ -103,6 +103,11 @@ Friend Module Server
         Return app.Dimensions(dimension).Members.First(Function(m) m.Label = label).Id
     End Function
 
+    ''' <summary>The member ids of an array that a caller passes.</summary>
+    Public Function IdList(ids As Object) As List(Of Integer)
+        Return CType(ids, IEnumerable).Cast(Of Object)().Select(Function(x) CInt(x)).ToList()
+    End Function
+
     Public Function DsnFolder(dsn As String) As String
         If Not Dsns.ContainsKey(dsn) Then Throw New ArgumentException("The DSN '" & dsn & "' is not registered on server " & Name & ".")
         Return Dsns(dsn)

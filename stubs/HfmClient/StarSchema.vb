@@ -49,8 +49,8 @@ Namespace HSVSTARSCHEMAACMLib
             Dim file = IO.Path.Combine(Server.DsnFolder(dsn), prefix & "_FACT")
             Dim app = session.App
             Dim selection = {scenarios, years, periods, views, entities, values, accounts, icps, custom1, custom2, custom3, custom4}.Select(
-                Function(ids) CType(ids, IEnumerable).Cast(Of Object)().Select(Function(x) CInt(x)).ToList()).ToList()
-            Dim parents = CType(entityParents, IEnumerable).Cast(Of Object)().Select(Function(x) CInt(x)).ToList()
+                AddressOf Server.IdList).ToList()
+            Dim parents = Server.IdList(entityParents)
             Dim rows = (From c In app.Cells
                         Where Enumerable.Range(0, 12).All(Function(d) d = 3 OrElse selection(d).Contains(c.Ids(d)))
                         From v In selection(3)
