@@ -32,6 +32,9 @@ Public Class StartMenuTests
 
     <Fact>
     Public Sub OpenAppNamesTheApplicationAndServerAndLogoffEndsTheSession()
+        Core.oClientUI = Nothing
+        Click(menu, "btnOpenApp_Click", OK)
+        Assert.Equal("Application failed to open", Seen.Single())
         Click(menu, "btnLogon_Click", Logon("admin", "admin"), OK)
         Click(menu, "btnOpenApp_Click", Pick("Comma"), OK)
         Assert.Equal("Application : Comma opened on server CONSOL01!", Seen.Last())
@@ -39,12 +42,16 @@ Public Class StartMenuTests
         Click(menu, "btnLogoff_Click")
         Assert.Null(Core.oSession)
         Assert.Throws(Of InvalidOperationException)(Function() session.SystemInfo)
+        Click(menu, "btnLogoff_Click")
         Click(menu, "btnOpenApp_Click", Answer(DialogResult.Cancel), OK)
         Assert.Equal("Application failed to open", Seen.Last())
     End Sub
 
     <Fact>
     Public Sub OpenAppV2ShowsTheAdminButtonsOnlyToAnAdmin()
+        Core.oClientUI = Nothing
+        Click(menu, "btnOpenAppV2_Click", OK)
+        Assert.Equal("Application failed to open", Seen.Single())
         ConnectV2("admin")
         Assert.StartsWith("CONSOL01\Comma - ", menu.Text)
         Assert.Equal("Connected User : admin [App Admin]", menu.tsLabelUserName.Text)
@@ -73,6 +80,11 @@ Public Class StartMenuTests
         Assert.Equal("Disconnected", menu.tsLabelUserName.Text)
         Assert.False(menu.btnServerInfo.Visible OrElse menu.btnDataMultiExtract.Visible)
         Assert.Throws(Of InvalidOperationException)(Function() session.Security)
+        ConnectV2("admin")
+        Click(menu, "btnLogoff_Click")
+        Click(menu, "Button5_Click")
+        Assert.Equal("Disconnected", menu.tsLabelUserName.Text)
+        Assert.False(menu.btnServerInfo.Visible OrElse menu.btnDataMultiExtract.Visible)
     End Sub
 
     <Fact>

@@ -24,7 +24,7 @@ Public Class frmStartMenu
     End Sub
 
     Private Sub btnOpenApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenApp.Click
-        If oClientUI.OpenApplication(oServer, oSession, sServer, sProduct, sApplication) Then
+        If oClientUI IsNot Nothing AndAlso oClientUI.OpenApplication(oServer, oSession, sServer, sProduct, sApplication) Then
             MsgBox("Application : " & sApplication & " opened on server " & sServer & "!")
         Else
             MsgBox("Application failed to open")
@@ -32,9 +32,10 @@ Public Class frmStartMenu
     End Sub
 
     ''' <summary>
-    ''' Needs an opened application, because oSession comes from OpenApplication.
+    ''' Does nothing without an opened application, because oSession comes from OpenApplication.
     ''' </summary>
     Private Sub btnLogoff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogoff.Click
+        If oSession Is Nothing Then Exit Sub
         'Grab a system info object from the session.
         oSystemInfo = oSession.SystemInfo
         oSystemInfo.GetUserName(sUserName)
@@ -82,9 +83,9 @@ Public Class frmStartMenu
     End Sub
 
     Private Sub btnOpenAppV2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenAppV2.Click
-        ' Requires a prior Log On, since oClientUI is only assigned in the logon handlers. On
+        ' Fails without a prior Log On, since oClientUI is only assigned in the logon handlers. On
         ' success oServer, oSession, sServer, sProduct and sApplication are filled by reference.
-        If oClientUI.OpenApplication(oServer, oSession, sServer, sProduct, sApplication) Then
+        If oClientUI IsNot Nothing AndAlso oClientUI.OpenApplication(oServer, oSession, sServer, sProduct, sApplication) Then
             ' For example, server "SRV1" and application "Comma" give "SRV1\Comma - Oracle
             ' Hyperion Financial Management, Fission Edition".
             Me.Text = sServer & "\" & sApplication & " - Oracle Hyperion Financial Management, Fission Edition"
@@ -114,12 +115,15 @@ Public Class frmStartMenu
     ''' admin-only buttons are hidden here so they don't stay visible after logoff.
     ''' </summary>
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogoffV2.Click
-        'Grab a system info object from the session.
-        oSystemInfo = oSession.SystemInfo
-        oSystemInfo.GetUserName(sUserName)
-        Dim iUserID As Integer
-        oSystemInfo.GetActivityUserID(sUserName, iUserID)
-        oSystemInfo.KillUsers(True, "", False, iUserID, True, 0)
+        ' Without an opened application there is no session to end, only the form to reset.
+        If oSession IsNot Nothing Then
+            'Grab a system info object from the session.
+            oSystemInfo = oSession.SystemInfo
+            oSystemInfo.GetUserName(sUserName)
+            Dim iUserID As Integer
+            oSystemInfo.GetActivityUserID(sUserName, iUserID)
+            oSystemInfo.KillUsers(True, "", False, iUserID, True, 0)
+        End If
         'clean up memory objects we used
         oSystemInfo = Nothing
         oSession = Nothing
