@@ -50,7 +50,7 @@ Public Class PovControlTests
         CheckSelection()
         Click(main, "cmdGo_Click")
         Dim progress = Global.PovControl.My.MyProject.Forms.frmProgress
-        WaitFor(Function() progress.lblTask.Text = "Export Complete.")
+        Run(Sub() WaitFor(Function() progress.lblTask.Text = "Export Complete."))
         Assert.Equal({" 4", " 4", "Close"}, {progress.lblTotalRecords.Text, progress.lblCurRecord.Text, progress.cmdClose.Text})
         Assert.Equal({"Scenario;Year;Period;View;Entity;Value;Account;ICP;Custom1;Custom2;Custom3;Custom4;Parent;Amount",
                       "Actual;2025;Jan;Periodic;UK;<Entity Currency>;Sales;[ICP None];Retail;[None];[None];[None];Group;100",
@@ -60,6 +60,18 @@ Public Class PovControlTests
                      IO.File.ReadAllLines(IO.Path.Combine(dsnFolder, "Comma_FACT")))
         Click(progress, "cmdClose_Click")
         Assert.False(progress.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub GoWithNoStoredCellsCompletesWithNoRecordsAndNoError()
+        CheckSelection()
+        Check(main.oFormPOV, 1, "2026")
+        Check(main.oFormPOV, 2, "Feb")
+        Click(main, "cmdGo_Click")
+        Dim progress = Global.PovControl.My.MyProject.Forms.frmProgress
+        Run(Sub() WaitFor(Function() progress.lblTask.Text = "Export Complete."))
+        Assert.Equal({" 0", " 0", "Close"}, {progress.lblTotalRecords.Text, progress.lblCurRecord.Text, progress.cmdClose.Text})
+        Assert.Single(IO.File.ReadAllLines(IO.Path.Combine(dsnFolder, "Comma_FACT")))
     End Sub
 
     <Fact>

@@ -67,8 +67,9 @@ ErrorHandler:
 		
 		' reset the progress bar
 		wndProgress.Min = 0
-		' Min and Max are set before Value so the value is applied against the current range.
-		wndProgress.Max = lRecCount
+		' Min and Max are set before Value so the value is applied against the current range. The bar
+		' refuses a Max that is not above Min, so with no records yet it keeps its current range.
+		If lRecCount > 0 Then wndProgress.Max = lRecCount
 		
 		wndProgress.Value = lCurRecProcessed
 		

@@ -27,6 +27,8 @@ Namespace AxComctlLib
                 Return Maximum
             End Get
             Set(value As Single)
+                ' As in the VB6 bar, the maximum must stay above the minimum.
+                If value <= Min Then Err.Raise(380, , "Invalid property value")
                 Maximum = CInt(value)
             End Set
         End Property
