@@ -35,14 +35,14 @@ Friend Class frmMain
 		' Only slots 0 to 11 are filled here and passed on, one for each dimension enabled in
 		' frmMain_Load.
 		Dim vPOV(12) As Object
-		Dim vEntity As Object
+		Dim vEntityParents As Object
 		Dim dbName As String
 
-		Dim vScenario As Object
+		Dim vParents As Object
 
 		' Retrieve the selected dimension member values
-		vEntity = Nothing
-		vScenario = Nothing
+		vEntityParents = Nothing
+		vParents = Nothing
 
 		lCount = 0
 
@@ -50,12 +50,12 @@ Friend Class frmMain
 
             oFormPOV.SelectDimension(lCount)
             If lCount = 4 Then
-                ' Only dimension 4 keeps its third output, as vEntity, which is passed to
+                ' Only dimension 4 keeps its third output, as vEntityParents, which is passed to
                 ' CreateStarSchema straight after vPOV(4); for the other dimensions that output
-                ' goes into vScenario.
-                oFormPOV.GetCheckedItems(lCount, vPOV(lCount), vEntity)
+                ' goes into vParents.
+                oFormPOV.GetCheckedItems(lCount, vPOV(lCount), vEntityParents)
             Else
-                oFormPOV.GetCheckedItems(lCount, vPOV(lCount), vScenario)
+                oFormPOV.GetCheckedItems(lCount, vPOV(lCount), vParents)
             End If
 
             ' A dimension with no checked members leaves its slot as Nothing, so the extract stops
@@ -82,7 +82,7 @@ Friend Class frmMain
         End If
 
 
-        oStarSchema.CreateStarSchema(dbName, txtPrefix.Text, HSVSTARSCHEMAACMLib.SS_PUSH_OPTIONS.SS_PUSH_ACM, HSVSTARSCHEMAACMLib.EA_EXTRACT_TYPE_FLAGS.EA_PUSH_VIEW_ONLY, True, vPOV(0), vPOV(1), vPOV(2), vPOV(3), vPOV(4), vEntity, vPOV(5), vPOV(6), vPOV(7), vPOV(8), vPOV(9), vPOV(10), vPOV(11))
+        oStarSchema.CreateStarSchema(dbName, txtPrefix.Text, HSVSTARSCHEMAACMLib.SS_PUSH_OPTIONS.SS_PUSH_ACM, HSVSTARSCHEMAACMLib.EA_EXTRACT_TYPE_FLAGS.EA_PUSH_VIEW_ONLY, True, vPOV(0), vPOV(1), vPOV(2), vPOV(3), vPOV(4), vEntityParents, vPOV(5), vPOV(6), vPOV(7), vPOV(8), vPOV(9), vPOV(10), vPOV(11))
 
 		' The progress form opens only after CreateStarSchema returns; if it raises an error,
 		' control jumps to cmdGoErr instead.
@@ -111,10 +111,10 @@ cmdGoErr:
 
 		Dim lDim As Integer
 
-		' user login
-		Dim strUser As String = Nothing
-		Dim strPwd As String = Nothing
-		Dim strDomain As String = Nothing
+		' server, product and application that OpenApplication opens
+		Dim strServer As String = Nothing
+		Dim strProduct As String = Nothing
+		Dim strApplication As String = Nothing
 		' results of calls
 		Dim bResult As Boolean
 		Dim vName As Object
@@ -134,7 +134,7 @@ cmdGoErr:
 
             ' user cancelled out of the login screen otherwise we proceed
             ' open the application
-            bResult = oClientUI.OpenApplication(oServer, oSession, strUser, strPwd, strDomain)
+            bResult = oClientUI.OpenApplication(oServer, oSession, strServer, strProduct, strApplication)
             If (bResult) Then
                 ' initialize the form POV
                 For lDim = 0 To 11
@@ -161,7 +161,7 @@ cmdGoErr:
                 oStarSchema.SetSession(oSession)
 
                 ' Set the Default Schema Prefix Name 
-                txtPrefix.Text = strDomain
+                txtPrefix.Text = strApplication
 
                 ' Get a list of the DSNs 
                 vName = oServer.EnumRegisteredDSNs()
