@@ -75,14 +75,14 @@ Public Class StartMenuTests
         Dim title = menu.Text
         ConnectV2("admin")
         Dim session = Core.oSession
-        Click(menu, "Button5_Click")
+        Click(menu, "btnLogoffV2_Click")
         Assert.Equal(title, menu.Text)
         Assert.Equal("Disconnected", menu.tsLabelUserName.Text)
         Assert.False(menu.btnServerInfo.Visible OrElse menu.btnDataMultiExtract.Visible)
         Assert.Throws(Of InvalidOperationException)(Function() session.Security)
         ConnectV2("admin")
         Click(menu, "btnLogoff_Click")
-        Click(menu, "Button5_Click")
+        Click(menu, "btnLogoffV2_Click")
         Assert.Equal("Disconnected", menu.tsLabelUserName.Text)
         Assert.False(menu.btnServerInfo.Visible OrElse menu.btnDataMultiExtract.Visible)
     End Sub

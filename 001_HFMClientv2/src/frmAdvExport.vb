@@ -91,7 +91,7 @@ Friend Class frmAdvExport
 
 
 
-    Private Sub frmMain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAdvExport_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         ' The cursor is reset at the end even if setup fails, because the Catch below handles
         ' every exception and the form goes on loading.
@@ -157,12 +157,12 @@ Friend Class frmAdvExport
     End Sub
 
 
-    Private Sub GroupBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gbDataSubset.Enter
+    Private Sub gbDataSubset_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gbDataSubset.Enter
 
     End Sub
 
 
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblFileFolder.Click
+    Private Sub lblFileFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblFileFolder.Click
 
     End Sub
 
@@ -170,7 +170,7 @@ Friend Class frmAdvExport
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFileFolder.TextChanged
+    Private Sub txtFileFolder_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFileFolder.TextChanged
         ' Trim keeps View disabled for a path of only spaces.
         If Trim(txtFileFolder.Text) <> "" Then
             btnViewFileFolder.Enabled = True
@@ -180,7 +180,7 @@ Friend Class frmAdvExport
 
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFileNameTemplate.TextChanged
+    Private Sub txtFileNameTemplate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFileNameTemplate.TextChanged
 
     End Sub
 

@@ -50,7 +50,7 @@ Public Class frmStartMenu
         oServer = Nothing
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExtractMetadata.Click
+    Private Sub btnExtractMetadata_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExtractMetadata.Click
         Dim myfrmExtractMeta As New frmExtractMetadata
         myfrmExtractMeta.ShowDialog()
         myfrmExtractMeta = Nothing
@@ -114,7 +114,7 @@ Public Class frmStartMenu
     ''' Besides ending the session, this puts the form back to its disconnected state. The
     ''' admin-only buttons are hidden here so they don't stay visible after logoff.
     ''' </summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogoffV2.Click
+    Private Sub btnLogoffV2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogoffV2.Click
         ' Without an opened application there is no session to end, only the form to reset.
         If oSession IsNot Nothing Then
             'Grab a system info object from the session.
