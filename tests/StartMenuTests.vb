@@ -101,7 +101,7 @@ Public Class StartMenuTests
 
     <Fact>
     Public Sub HelpAndExtractMetadataV2AnswerWithTheirMessages()
-        Click(menu, "HelpToolStripMenuItem1_Click", OK)
+        Click(menu, "HelpToolStripMenuItem_Click", OK)
         Click(menu, "btnExtractMetadataV2_Click", OK)
         Assert.Equal("This has not been implemented yet, check my blog for updates!", Seen.Single())
     End Sub

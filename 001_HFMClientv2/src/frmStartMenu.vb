@@ -57,7 +57,7 @@ Public Class frmStartMenu
     End Sub
 
 
-    Private Sub HelpToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem1.Click
+    Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
         MsgBox("You don't need help..... yet!")
     End Sub
 
