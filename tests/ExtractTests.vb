@@ -12,7 +12,7 @@ Public Class ExtractTests
 
     Public Sub New()
         menu.Show()
-        Click(menu, "mnuLogonV2_Click", Logon("admin", "admin"), OK)
+        Click(menu, "btnLogonV2_Click", Logon("admin", "admin"), OK)
         Click(menu, "btnOpenAppV2_Click", Pick("Comma"))
     End Sub
 

@@ -18,7 +18,7 @@ Public Class StartMenuTests
 
     ''' <summary>Logs on with the V2 button and opens the Comma application with the V2 button.</summary>
     Private Sub ConnectV2(user As String)
-        Click(menu, "mnuLogonV2_Click", Logon(user, user), OK)
+        Click(menu, "btnLogonV2_Click", Logon(user, user), OK)
         Click(menu, "btnOpenAppV2_Click", Pick("Comma"))
     End Sub
 
@@ -64,7 +64,7 @@ Public Class StartMenuTests
     <Fact>
     Public Sub LogOnV2AsTheWindowsUserAsksNothing()
         menu.mnuWindowsUser.Checked = True
-        Click(menu, "mnuLogonV2_Click", OK)
+        Click(menu, "btnLogonV2_Click", OK)
         Assert.Equal({"User clicked Logon"}, Seen)
         Click(menu, "btnOpenAppV2_Click", Pick("Fission"))
         Assert.Equal("Connected User : " & Environment.UserName, menu.tsLabelUserName.Text)

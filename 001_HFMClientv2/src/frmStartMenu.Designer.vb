@@ -34,7 +34,7 @@ Partial Class frmStartMenu
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuWindowsUser = New System.Windows.Forms.ToolStripMenuItem()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.mnuLogonV2 = New System.Windows.Forms.Button()
+        Me.btnLogonV2 = New System.Windows.Forms.Button()
         Me.btnExtractMetadataV2 = New System.Windows.Forms.Button()
         Me.btnOpenAppV2 = New System.Windows.Forms.Button()
         Me.btnLogoffV2 = New System.Windows.Forms.Button()
@@ -143,7 +143,7 @@ Partial Class frmStartMenu
         '
         Me.GroupBox2.Controls.Add(Me.btnDataMultiExtract)
         Me.GroupBox2.Controls.Add(Me.btnServerInfo)
-        Me.GroupBox2.Controls.Add(Me.mnuLogonV2)
+        Me.GroupBox2.Controls.Add(Me.btnLogonV2)
         Me.GroupBox2.Controls.Add(Me.btnExtractMetadataV2)
         Me.GroupBox2.Controls.Add(Me.btnOpenAppV2)
         Me.GroupBox2.Controls.Add(Me.btnLogoffV2)
@@ -154,14 +154,14 @@ Partial Class frmStartMenu
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Extra Crispy"
         '
-        'mnuLogonV2
+        'btnLogonV2
         '
-        Me.mnuLogonV2.Location = New System.Drawing.Point(29, 27)
-        Me.mnuLogonV2.Name = "mnuLogonV2"
-        Me.mnuLogonV2.Size = New System.Drawing.Size(136, 50)
-        Me.mnuLogonV2.TabIndex = 0
-        Me.mnuLogonV2.Text = "Log On"
-        Me.mnuLogonV2.UseVisualStyleBackColor = True
+        Me.btnLogonV2.Location = New System.Drawing.Point(29, 27)
+        Me.btnLogonV2.Name = "btnLogonV2"
+        Me.btnLogonV2.Size = New System.Drawing.Size(136, 50)
+        Me.btnLogonV2.TabIndex = 0
+        Me.btnLogonV2.Text = "Log On"
+        Me.btnLogonV2.UseVisualStyleBackColor = True
         '
         'btnExtractMetadataV2
         '
@@ -259,7 +259,7 @@ Partial Class frmStartMenu
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuWindowsUser As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents mnuLogonV2 As System.Windows.Forms.Button
+    Friend WithEvents btnLogonV2 As System.Windows.Forms.Button
     Friend WithEvents btnExtractMetadataV2 As System.Windows.Forms.Button
     Friend WithEvents btnOpenAppV2 As System.Windows.Forms.Button
     Friend WithEvents btnLogoffV2 As System.Windows.Forms.Button

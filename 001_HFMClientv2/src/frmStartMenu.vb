@@ -65,7 +65,7 @@ Public Class frmStartMenu
         Application.Exit()
     End Sub
 
-    Private Sub mnuLogonV2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLogonV2.Click
+    Private Sub btnLogonV2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogonV2.Click
         oClient = New HsxClient
         'Setup the Client UI
         oClientUI = New HsxClientUI
