@@ -163,8 +163,7 @@ Namespace HSVCDATALOADLib
                               (Not c.Calculated OrElse CBool(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_EXTRACT_CALC)))
                         Let cellView = If(view = "", app.Dimensions(0).Members(c.Ids(0)).DefaultView, view)
                         Select String.Join(CStr(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_DELIMITER_CHAR)),
-                            Enumerable.Range(0, 12).Select(Function(d) If(d = 3, cellView, app.Label(d, c.Ids(d)))).Concat(
-                                {app.ViewAmount(c, cellView).ToString(CultureInfo.InvariantCulture)}))).ToList()
+                            app.Labels(c, cellView).Concat({app.ViewAmount(c, cellView).ToString(CultureInfo.InvariantCulture)}))).ToList()
             IO.File.WriteAllLines(dataFile, lines)
             IO.File.WriteAllLines(logFile, {"Data extract of application " & app.Name & " " & Now.ToString("s"),
                                             "Data extract completed: " & lines.Count() & " lines written to " & dataFile})

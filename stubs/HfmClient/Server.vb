@@ -41,6 +41,11 @@ Friend Class ServerApp
         Return Dimensions(dimension).Members(id).Label
     End Function
 
+    ''' <summary>The labels of a cell's members in dimension order, with the view given in the View slot.</summary>
+    Public Function Labels(cell As ServerCell, view As String) As IEnumerable(Of String)
+        Return Enumerable.Range(0, 12).Select(Function(d) If(d = 3, view, Label(d, cell.Ids(d))))
+    End Function
+
     ''' <summary>The amount of a stored cell in a view: "YTD" sums the cell's periodic amounts from the
     ''' first period to its own, "Periodic" is the stored amount, anything else takes the scenario's default view.</summary>
     Public Function ViewAmount(cell As ServerCell, view As String) As Double

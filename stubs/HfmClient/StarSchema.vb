@@ -54,10 +54,10 @@ Namespace HSVSTARSCHEMAACMLib
             Dim rows = (From c In app.Cells
                         Where Enumerable.Range(0, 12).All(Function(d) d = 3 OrElse selection(d).Contains(c.Ids(d)))
                         From v In selection(3)
+                        Let view = app.Label(3, v)
                         Let parent = parents(selection(4).IndexOf(c.Ids(4)))
-                        Select String.Join(";", Enumerable.Range(0, 12).Select(
-                            Function(d) If(d = 3, app.Label(3, v), app.Label(d, c.Ids(d)))).Concat(
-                            {If(parent < 0, "", app.Label(4, parent)), app.ViewAmount(c, app.Label(3, v)).ToString(CultureInfo.InvariantCulture)}))).ToList()
+                        Select String.Join(";", app.Labels(c, view).Concat(
+                            {If(parent < 0, "", app.Label(4, parent)), app.ViewAmount(c, view).ToString(CultureInfo.InvariantCulture)}))).ToList()
             SyncLock taskLock
                 state = HPPROGRESSSTATES.ST_PS_INQUEUE_QUEUED
                 numRecords = 0
