@@ -152,17 +152,19 @@ Namespace HSVCDATALOADLib
             session.EnsureOpen()
             Dim app = session.App
             Dim value = Function(o As HSV_DATAEXTRACT_OPTION) options(o).CurrentValue
-            Dim subset = Function(o As HSV_DATAEXTRACT_OPTION) Server.IdList(value(o))
+            Dim scenario = CInt(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_SCENARIO_SUBSET))
+            Dim year = CInt(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_YEAR_SUBSET))
+            Dim periods = Server.IdList(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_PERIOD_SUBSET))
+            Dim entities = Server.IdList(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_ENTITY_SUBSET))
+            Dim accounts = Server.IdList(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_ACCOUNT_SUBSET))
+            Dim withCalculated = CBool(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_EXTRACT_CALC))
+            Dim delimiter = CStr(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_DELIMITER_CHAR))
             Dim view = {"", "YTD", "Periodic"}(CInt(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_VIEW)))
             Dim lines = (From c In app.Cells
-                        Where c.Ids(0) = CInt(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_SCENARIO_SUBSET)) AndAlso
-                              c.Ids(1) = CInt(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_YEAR_SUBSET)) AndAlso
-                              subset(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_PERIOD_SUBSET).Contains(c.Ids(2)) AndAlso
-                              subset(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_ENTITY_SUBSET).Contains(c.Ids(4)) AndAlso
-                              subset(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_ACCOUNT_SUBSET).Contains(c.Ids(6)) AndAlso
-                              (Not c.Calculated OrElse CBool(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_EXTRACT_CALC)))
+                        Where c.Ids(0) = scenario AndAlso c.Ids(1) = year AndAlso periods.Contains(c.Ids(2)) AndAlso
+                              entities.Contains(c.Ids(4)) AndAlso accounts.Contains(c.Ids(6)) AndAlso (Not c.Calculated OrElse withCalculated)
                         Let cellView = If(view = "", app.Dimensions(0).Members(c.Ids(0)).DefaultView, view)
-                        Select String.Join(CStr(value(HSV_DATAEXTRACT_OPTION.HSV_DATAEXTRACT_OPT_DELIMITER_CHAR)),
+                        Select String.Join(delimiter,
                             app.Labels(c, cellView).Concat({app.ViewAmount(c, cellView).ToString(CultureInfo.InvariantCulture)}))).ToList()
             IO.File.WriteAllLines(dataFile, lines)
             IO.File.WriteAllLines(logFile, {"Data extract of application " & app.Name & " " & Now.ToString("s"),
